@@ -82,15 +82,15 @@ Public Class Form1Tests
     <Fact>
     Public Sub CreatingAddsTheParameterToTheActivePart()
         Using form = Open()
-            Dim typed = {({"Longueur", "L1", "12.5"}), ({"Angle", "A1", "30"}), ({"Réel", "R1", "3.2"}), ({"Entier", "E1", "7"}), ({"Chaîne", "C1", "acier"})}
+            Dim typed = {({"L1", "12.5"}), ({"A1", "30"}), ({"R1", "3.2"}), ({"E1", "7"}), ({"C1", "acier"})}
             Dim made = {({"Length", 12.5}), ({"Angle", 30.0}), ({"Real", 3.2}), ({"Integer", 7}), ({"String", "acier"})}
             For i = 0 To 4
                 CType(Find(form, "ComboTypeParam"), ComboBox).SelectedIndex = i
-                Find(form, "TextBoxNomParam").Text = typed(i)(1)
-                Find(form, "TextBoxValeur").Text = typed(i)(2)
+                Find(form, "TextBoxNomParam").Text = typed(i)(0)
+                Find(form, "TextBoxValeur").Text = typed(i)(1)
                 CType(Find(form, "CmdCreerParam"), Button).PerformClick()
 
-                Dim parameter = CType(Session().ActiveDocument, MECMOD.PartDocument).Part.Parameters.Item(typed(i)(1))
+                Dim parameter = CType(Session().ActiveDocument, MECMOD.PartDocument).Part.Parameters.Item(typed(i)(0))
                 Assert.Equal(made(i)(0), parameter.Kind)
                 Assert.Equal(made(i)(1), parameter.Value)
             Next
