@@ -15,8 +15,8 @@ Public Class Form1
 
         'gère la virgule et le point pour les doubles 3,2 pour double et 2 pour entier
         Dim ci As CultureInfo = CultureInfo.InvariantCulture.Clone()
-        ' Only "." is taken as the decimal point, whatever the Windows regional settings. For
-        ' example, "3.2" gives 3.2.
+        ' A comma is read as the decimal point too, whatever the Windows regional settings. For
+        ' example, "3,2" and "3.2" both give 3.2.
         ci.NumberFormat.NumberDecimalSeparator = "."
 
 
@@ -58,7 +58,7 @@ Public Class Form1
 
             ParamReel = param.CreateReal("", 0)
             ParamReel.Rename(TextBoxNomParam.Text)
-            ParamReel.Value = Convert.ToDouble(TextBoxValeur.Text, ci)
+            ParamReel.Value = Convert.ToDouble(TextBoxValeur.Text.Replace(",", "."), ci)
             prt.Update()
 
         End If
@@ -66,7 +66,7 @@ Public Class Form1
 
             ParamLong = param.CreateDimension("", "Length", 0)
             ParamLong.Rename(TextBoxNomParam.Text)
-            ParamLong.Value = Convert.ToDouble(TextBoxValeur.Text, ci)
+            ParamLong.Value = Convert.ToDouble(TextBoxValeur.Text.Replace(",", "."), ci)
             prt.Update()
 
         End If
@@ -74,7 +74,7 @@ Public Class Form1
 
             ParamAngle = param.CreateDimension("", "Angle", 0)
             ParamAngle.Rename(TextBoxNomParam.Text)
-            ParamAngle.Value = Convert.ToDouble(TextBoxValeur.Text, ci)
+            ParamAngle.Value = Convert.ToDouble(TextBoxValeur.Text.Replace(",", "."), ci)
             prt.Update()
 
         End If
@@ -185,6 +185,10 @@ Public Class Form1
 
     End Sub
 
+    Private Sub ComboTypeParam_TextChanged(sender As System.Object, e As System.EventArgs) Handles ComboTypeParam.TextChanged
+        Check()
+    End Sub
+
     Private Sub TextBoxNomParam_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBoxNomParam.TextChanged
         Check()
     End Sub
@@ -231,7 +235,7 @@ Public Class Form1
 
             Try
                 Dim a As Double
-                a = Convert.ToDouble(TextBoxValeur.Text, ci)
+                a = Convert.ToDouble(TextBoxValeur.Text.Replace(",", "."), ci)
                 LabelWarning.Text = ""
                 LabelOKValeur.Text = "OK"
                 LabelOKValeur.ForeColor = Color.Green

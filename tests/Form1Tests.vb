@@ -82,7 +82,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub CreatingAddsTheParameterToTheActivePart()
         Using form = Open()
-            Dim typed = {({"L1", "12.5"}), ({"A1", "30"}), ({"R1", "3.2"}), ({"E1", "7"}), ({"C1", "acier"})}
+            Dim typed = {({"L1", "12.5"}), ({"A1", "30"}), ({"R1", "3,2"}), ({"E1", "7"}), ({"C1", "acier"})}
             Dim made = {({"Length", 12.5}), ({"Angle", 30.0}), ({"Real", 3.2}), ({"Integer", 7}), ({"String", "acier"})}
             For i = 0 To 4
                 CType(Find(form, "ComboTypeParam"), ComboBox).SelectedIndex = i
